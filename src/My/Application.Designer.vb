@@ -1,0 +1,12 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Protected Overrides Sub OnCreateMainForm()
+            LoadTables(IO.Path.Combine(Me.Info.DirectoryPath, "trs2ll.csv"))
+            Me.MainForm = Global.trs2ll.Form1
+        End Sub
+
+    End Class
+
+End Namespace
