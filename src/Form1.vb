@@ -122,8 +122,8 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Index of the last three-value entry in byte_values; 300 values give 99.
-        Max = CInt((byte_values.Length / 3) - 1)
+        ' Index of the last three-value entry in RowCodes; 300 values give 99.
+        Max = CInt((RowCodes.Length / 3) - 1)
 
         rbtnDegMin.Select()
 

@@ -38,13 +38,13 @@ Module Module2
         ' above 0, so -1 matches every row.
         For i = 0 To Max
             If (iState > 0 And Meridian > 0) Then
-                If ((iState = byte_values(i, 2)) And (Meridian = byte_values(i, 0))) Then
+                If ((iState = RowCodes(i, 2)) And (Meridian = RowCodes(i, 0))) Then
                     getTRS(x1, y1, i, l)
                 End If
             ElseIf (iState > 0) Then
-                If iState = byte_values(i, 2) Then getTRS(x1, y1, i, l)
+                If iState = RowCodes(i, 2) Then getTRS(x1, y1, i, l)
             ElseIf Meridian > 0 Then
-                If Meridian = byte_values(i, 0) Then getTRS(x1, y1, i, l)
+                If Meridian = RowCodes(i, 0) Then getTRS(x1, y1, i, l)
             Else
                 getTRS(x1, y1, i, l)
             End If
@@ -56,8 +56,8 @@ Module Module2
     Sub getTRS(ByVal xPos As Integer, ByVal yPos As Integer, ByVal i As Integer, ByRef l As String)
         ' A row whose half code differs from Half is skipped only when Half is 1 and the row's
         ' code is not 4.
-        If Half <> byte_values(i, 1) Then
-            If (Half = 1) And (byte_values(i, 1) <> 4) Then
+        If Half <> RowCodes(i, 1) Then
+            If (Half = 1) And (RowCodes(i, 1) <> 4) Then
                 Exit Sub
             End If
         End If
@@ -68,7 +68,7 @@ Module Module2
         If Half = 3 Then
             S = Chr(189)
             T = Chr(189)
-        ElseIf byte_values(i, 1) = 4 Then
+        ElseIf RowCodes(i, 1) = 4 Then
             S = Chr(190)
         ElseIf Half = 1 Then
             S = Chr(189)
@@ -76,20 +76,20 @@ Module Module2
             T = Chr(189)
         End If
         ' Both bounds are inclusive.
-        If (((yPos >= integer_values(i, 0)) And (yPos <= integer_values(i, 1))) And ((xPos >= integer_values(i, 2)) And (xPos <= integer_values(i, 3)))) = True Then
-            lat = real_values(i, 2) + real_values(i, 3) * yPos
+        If (((yPos >= RowBounds(i, 0)) And (yPos <= RowBounds(i, 1))) And ((xPos >= RowBounds(i, 2)) And (xPos <= RowBounds(i, 3)))) = True Then
+            lat = RowDegrees(i, 2) + RowDegrees(i, 3) * yPos
 
-            If real_values(i, 1) > -0.0167 Then
+            If RowDegrees(i, 1) > -0.0167 Then
                 ' 0.0174533 converts degrees to radians. Dividing by the cosine widens the
                 ' longitude step at higher latitudes.
-                lng = real_values(i, 0) + (real_values(i, 1) * xPos / Math.Cos(lat * 0.0174533))
+                lng = RowDegrees(i, 0) + (RowDegrees(i, 1) * xPos / Math.Cos(lat * 0.0174533))
             Else
-                lng = real_values(i, 0) + (real_values(i, 1) * xPos)
+                lng = RowDegrees(i, 0) + (RowDegrees(i, 1) * xPos)
             End If
             If EastWest = 1 Then s1 = "W" Else s1 = "E"
             If NorthSouth = 1 Then NS = "S " Else NS = "N "
             l = l + Township.ToString + T + NS + Range.ToString + S + s1 + Section.ToString + MeridianName(i) + " " + _
-                 StateAbv(byte_values(i, 2)) + vbCrLf + FormatDegrees(lat, lng) + vbCrLf
+                 StateAbv(RowCodes(i, 2)) + vbCrLf + FormatDegrees(lat, lng) + vbCrLf
         End If
     End Sub
     Function FormatDegrees(ByVal lat As Single, ByVal lng As Single) As String
@@ -149,15 +149,15 @@ Module Module2
     Function MeridianName(ByVal i As Integer) As String
         Dim j As Integer
         ' Kept as "?code|" when no Merid entry matches. Entry 0 is never compared.
-        MeridianName = "?" + byte_values(i, 0).ToString + "|"
+        MeridianName = "?" + RowCodes(i, 0).ToString + "|"
         For j = 1 To 19
-            If byte_values(i, 0) = Merid(j) Then MeridianName = "  " + MeridName(j)
+            If RowCodes(i, 0) = Merid(j) Then MeridianName = "  " + MeridName(j)
         Next
     End Function
     Sub DisplayFields(ByVal i)
-        MessageBox.Show(real_values(i, 0) & " " & real_values(i, 1) & " " & real_values(i, 2) & " " & real_values(i, 3) & vbCrLf & integer_values(i, 0) & " " & _
-                             integer_values(i, 1) & " " & integer_values(i, 2) & " " & integer_values(i, 3) & vbCrLf & byte_values(i, 0) & " " & _
-                             byte_values(i, 1) & " " & byte_values(i, 2) & vbCrLf & i)
+        MessageBox.Show(RowDegrees(i, 0) & " " & RowDegrees(i, 1) & " " & RowDegrees(i, 2) & " " & RowDegrees(i, 3) & vbCrLf & RowBounds(i, 0) & " " & _
+                             RowBounds(i, 1) & " " & RowBounds(i, 2) & " " & RowBounds(i, 3) & vbCrLf & RowCodes(i, 0) & " " & _
+                             RowCodes(i, 1) & " " & RowCodes(i, 2) & vbCrLf & i)
     End Sub
 
 

@@ -122,9 +122,9 @@ Public Class Form1Tests
             Threading.Thread.CurrentThread.CurrentCulture = culture
             IO.File.Delete(path)
         End Try
-        Assert.Equal(100.5, real_values(0, 0))
+        Assert.Equal(100.5, RowDegrees(0, 0))
         Assert.Equal("?75|", MeridianName(0))
-        Assert.Equal("CO ", StateAbv(byte_values(0, 2)))
+        Assert.Equal("CO ", StateAbv(RowCodes(0, 2)))
     End Sub
 
 End Class
