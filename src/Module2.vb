@@ -15,7 +15,7 @@ Module Module2
     
     Sub Legal2LL(ByRef l As String)
         Dim xLongDir() As Integer, yLatDir() As Integer
-        Dim i As Integer, x1 As Integer, y1 As Integer
+        Dim i As Integer, xPos As Integer, yPos As Integer
         ' These tables are indexed by Section, so Section must be 1 to 36. Rows alternate
         ' direction: sections 1 to 6 run from column 5 to 0, and sections 7 to 12 run from 0 to 5.
         xLongDir = New Integer() {0, 5, 4, 3, 2, 1, 0, 0, 1, 2, 3, 4, 5, 5, 4, 3, 2, 1, 0, 0 _
@@ -23,30 +23,30 @@ Module Module2
         yLatDir = New Integer() {0, 0, 0, 0, 0, 0, 0, 1, 1, 1, 1, 1, 1, 2, 2, 2, 2, 2, 2, 3 _
                                  , 3, 3, 3, 3, 3, 4, 4, 4, 4, 4, 4, 5, 5, 5, 5, 5, 5}
         If Not InputOK(l) Then Exit Sub
-        ' Each township or range step is 6 section widths. For Range 2 West, x1 = -12 plus the
-        ' column. For Range 2 East, x1 = -(-12 + 6) = 6 plus the column.
-        x1 = -6 * Range
-        If EastWest = 0 Then x1 = -(x1 + 6)
-        x1 = x1 + xLongDir(Section)
-        y1 = 6 * Township
-        ' For Township 3 North, y1 = 18. For Township 3 South, y1 = -(18 - 6) = -12, so the row
+        ' Each township or range step is 6 section widths. For Range 2 West, xPos = -12 plus the
+        ' column. For Range 2 East, xPos = -(-12 + 6) = 6 plus the column.
+        xPos = -6 * Range
+        If EastWest = 0 Then xPos = -(xPos + 6)
+        xPos = xPos + xLongDir(Section)
+        yPos = 6 * Township
+        ' For Township 3 North, yPos = 18. For Township 3 South, yPos = -(18 - 6) = -12, so the row
         ' offset then gets 12 added.
-        If NorthSouth = 1 Then y1 = -(y1 - 6)
-        y1 = yLatDir(Section) - y1
+        If NorthSouth = 1 Then yPos = -(yPos - 6)
+        yPos = yLatDir(Section) - yPos
 
         ' Scans rows 0 to Max inclusive. A state or meridian filter applies only when its value is
         ' above 0, so -1 matches every row.
         For i = 0 To Max
             If (iState > 0 And Meridian > 0) Then
                 If ((iState = RowCodes(i, 2)) And (Meridian = RowCodes(i, 0))) Then
-                    getTRS(x1, y1, i, l)
+                    getTRS(xPos, yPos, i, l)
                 End If
             ElseIf (iState > 0) Then
-                If iState = RowCodes(i, 2) Then getTRS(x1, y1, i, l)
+                If iState = RowCodes(i, 2) Then getTRS(xPos, yPos, i, l)
             ElseIf Meridian > 0 Then
-                If Meridian = RowCodes(i, 0) Then getTRS(x1, y1, i, l)
+                If Meridian = RowCodes(i, 0) Then getTRS(xPos, yPos, i, l)
             Else
-                getTRS(x1, y1, i, l)
+                getTRS(xPos, yPos, i, l)
             End If
         Next
 
@@ -62,7 +62,7 @@ Module Module2
             End If
         End If
 
-        Dim s1 As String
+        Dim EW As String
         Dim lat As Single, lng As Single
         Dim S As String = " ", T As String = " ", NS As String
         If Half = 3 Then
@@ -86,16 +86,16 @@ Module Module2
             Else
                 lng = RowDegrees(i, 0) + (RowDegrees(i, 1) * xPos)
             End If
-            If EastWest = 1 Then s1 = "W" Else s1 = "E"
+            If EastWest = 1 Then EW = "W" Else EW = "E"
             If NorthSouth = 1 Then NS = "S " Else NS = "N "
-            l = l + Township.ToString + T + NS + Range.ToString + S + s1 + Section.ToString + MeridianName(i) + " " + _
+            l = l + Township.ToString + T + NS + Range.ToString + S + EW + Section.ToString + MeridianName(i) + " " + _
                  StateAbv(RowCodes(i, 2)) + vbCrLf + FormatDegrees(lat, lng) + vbCrLf
         End If
     End Sub
     Function FormatDegrees(ByVal lat As Single, ByVal lng As Single) As String
         FormatDegrees = " "
-        Dim S As String = " ", I As Integer, J As Integer
-        Dim Lat2 As Single, Lng2 As Single
+        Dim S As String = " ", LatDegrees As Integer, LngDegrees As Integer
+        Dim LatMinutes As Single, LngMinutes As Single
         Select Case DegreesFormat
             Case 0
                 ' The longitude suffix is always "W", whatever the sign.
@@ -103,11 +103,11 @@ Module Module2
 
             Case 1
                 ' Int rounds down, so 40.25 gives 40 and 15.0 minutes.
-                I = CInt(Int(lat))
-                J = CInt(Int(lng))
-                Lat2 = 60 * (lat - I)
-                Lng2 = 60 * (lng - J)
-                FormatDegrees = I.ToString + S + Lat2.ToString("f1") + "'N," + J.ToString + S + Lng2.ToString("f1") + "'W" + vbCrLf + S
+                LatDegrees = CInt(Int(lat))
+                LngDegrees = CInt(Int(lng))
+                LatMinutes = 60 * (lat - LatDegrees)
+                LngMinutes = 60 * (lng - LngDegrees)
+                FormatDegrees = LatDegrees.ToString + S + LatMinutes.ToString("f1") + "'N," + LngDegrees.ToString + S + LngMinutes.ToString("f1") + "'W" + vbCrLf + S
             ' Any other DegreesFormat returns " ".
             Case Else
                 MessageBox.Show("shit " & DegreesFormat)
